@@ -60,19 +60,24 @@ Public Class Form1
                 cnt6.Enabled = True
             Next
             ' Selecting the last entry raises SelectedIndexChanged, which loads pattern lines and
-            ' draws.
+            ' draws. When it is already selected nothing is raised, so the handler is called.
+            If cmSpr.SelectedIndex = cmSpr.Items.Count - 1 Then cmSpr_SelectedIndexChanged(cmSpr, EventArgs.Empty)
             cmSpr.SelectedIndex = cmSpr.Items.Count - 1
 
             '初期設定
-            txRAdrup.Text = Hex(RAdrup)
-            txRAdrdw.Text = Hex(RAdrdw.ToString)
-            txEAdrup.Text = Hex(EAdrup.ToString)
-            txEAdrdw.Text = Hex(EAdrdw.ToString)
-            txSAdrup.Text = Hex(SAdrup.ToString)
-            txSAdrdw.Text = Hex(SAdrdw.ToString)
-            txRPalAdr.Text = Hex(RPalAdr.ToString)
+            ShowAddresses()
 
         End If
+    End Sub
+
+    Private Sub ShowAddresses()
+        txRAdrup.Text = Hex(RAdrup)
+        txRAdrdw.Text = Hex(RAdrdw.ToString)
+        txEAdrup.Text = Hex(EAdrup.ToString)
+        txEAdrdw.Text = Hex(EAdrdw.ToString)
+        txSAdrup.Text = Hex(SAdrup.ToString)
+        txSAdrdw.Text = Hex(SAdrdw.ToString)
+        txRPalAdr.Text = Hex(RPalAdr.ToString)
     End Sub
     'アドレス入力
     Private Sub txAdr_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txAdr.KeyPress
@@ -239,8 +244,8 @@ Public Class Form1
                 For i As Integer = 0 To 2
                     Palette(2, i + 1) = Enemies.Palette(0, i)
                     Palette(3, i + 1) = Enemies.Palette(1, i)
-                    pnPal.Controls(8 + i).Text = Hex(Enemies.Palette(0, i))
-                    pnPal.Controls(12 + i).Text = Hex(Enemies.Palette(1, i))
+                    pnPal.Controls(9 + i).Text = Hex(Enemies.Palette(0, i))
+                    pnPal.Controls(13 + i).Text = Hex(Enemies.Palette(1, i))
                 Next
         End Select
 
@@ -343,7 +348,16 @@ Public Class Form1
             .SAdrup = &H28510
             .SAdrdw = &H28410
             .RPalAdr = &H3D30F
+            ' Draw reads the fields and closing saves them, so they take the defaults too.
+            RAdrup = .RAdrup
+            RAdrdw = .RAdrdw
+            EAdrup = .EAdrup
+            EAdrdw = .EAdrdw
+            SAdrup = .SAdrup
+            SAdrdw = .SAdrdw
+            RPalAdr = .RPalAdr
         End With
+        ShowAddresses()
     End Sub
 
     Private Sub Form1_MouseWheel(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseWheel
@@ -353,10 +367,10 @@ Public Class Form1
             If dotSize <= 0 Then
                 dotSize = 1
             End If
-            Draw()
+            If buf IsNot Nothing Then Draw()
         Else
             dotSize += 1
-            Draw()
+            If buf IsNot Nothing Then Draw()
         End If
     End Sub
 
