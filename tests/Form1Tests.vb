@@ -8,7 +8,7 @@ Public Class Form1Tests
         Dim shown As Form1 = Nothing, disabled As Boolean
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
-                               shown = Application.OpenForms.OfType(Of Form1)().FirstOrDefault()
+                               shown = Application.OpenForms.OfType(Of Form1)().LastOrDefault()
                                If shown Is Nothing Then Return
                                t.Stop()
                                disabled = Not (shown.cmSpr.Enabled Or shown.txAdr.Enabled Or shown.txPt1.Enabled Or shown.TextBox1.Enabled Or shown.txRPalAdr.Enabled)
