@@ -83,11 +83,13 @@ Public Class Form1
     Private Sub txAdr_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txAdr.KeyPress
         If e.KeyChar = ChrW(13) Then
             ' Bad hex input, or an index outside the file during Draw, is swallowed and the old
-            ' picture stays.
+            ' address and picture stay.
+            Dim oldAddress As Integer = address
             Try
                 address = Convert.ToInt32(txAdr.Text, 16)
                 Draw()
             Catch ex As Exception
+                address = oldAddress
             End Try
         End If
     End Sub
@@ -103,7 +105,9 @@ Public Class Form1
     Private Sub Draw()
         graph = New Bitmap(pic.Width, pic.Height)
         Dim g As Graphics = Graphics.FromImage(graph)
-        g.FillRectangle(GetBrush(0), 0, 0, pic.Width, pic.Height)
+        Using back As SolidBrush = GetBrush(0)
+            g.FillRectangle(back, 0, 0, pic.Width, pic.Height)
+        End Using
 
         '描画準備
         Dim APointer As Integer
@@ -175,7 +179,9 @@ Public Class Form1
                     End If
                     ' Colour 0 is transparent and is never drawn.
                     If Data Then
-                        g.FillRectangle(GetBrush(Palette(attr, Data)), startPointX + X8 * dotSize, startPointY + Y8 * dotSize, dotSize, dotSize)
+                        Using brush As SolidBrush = GetBrush(Palette(attr, Data))
+                            g.FillRectangle(brush, startPointX + X8 * dotSize, startPointY + Y8 * dotSize, dotSize, dotSize)
+                        End Using
                     End If
                     startPointX += dotSize
                 Next
@@ -186,7 +192,10 @@ Public Class Form1
             Next
         Next
         g.Dispose()
+        ' The last picture is freed once the new one is shown.
+        Dim oldImage As Image = pic.Image
         pic.Image = graph
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
     Private Sub SetPTable(ByVal line As Integer, ByVal adr As Integer)
@@ -269,33 +278,43 @@ Public Class Form1
 
     Private Sub txRAdrup_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txRAdrup.KeyPress, txRAdrdw.KeyPress
         If e.KeyChar = ChrW(13) Then
+            ' A bad hex pair, or one that points outside the file, is dropped: the old pair stays.
+            Dim oldUp As Integer = RAdrup, oldDw As Integer = RAdrdw
             Try
                 RAdrup = Convert.ToInt32(txRAdrup.Text, 16)
                 RAdrdw = Convert.ToInt32(txRAdrdw.Text, 16)
                 Draw()
             Catch ex As Exception
+                RAdrup = oldUp
+                RAdrdw = oldDw
             End Try
         End If
     End Sub
 
     Private Sub txEAdrup_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txEAdrup.KeyPress, txEAdrdw.KeyPress
         If e.KeyChar = ChrW(13) Then
+            Dim oldUp As Integer = EAdrup, oldDw As Integer = EAdrdw
             Try
                 EAdrup = Convert.ToInt32(txEAdrup.Text, 16)
                 EAdrdw = Convert.ToInt32(txEAdrdw.Text, 16)
                 Draw()
             Catch ex As Exception
+                EAdrup = oldUp
+                EAdrdw = oldDw
             End Try
         End If
     End Sub
 
     Private Sub txSAdrup_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txSAdrup.KeyPress, txSAdrdw.KeyPress
         If e.KeyChar = ChrW(13) Then
+            Dim oldUp As Integer = SAdrup, oldDw As Integer = SAdrdw
             Try
                 SAdrup = Convert.ToInt32(txSAdrup.Text, 16)
                 SAdrdw = Convert.ToInt32(txSAdrdw.Text, 16)
                 Draw()
             Catch ex As Exception
+                SAdrup = oldUp
+                SAdrdw = oldDw
             End Try
         End If
     End Sub

@@ -96,6 +96,11 @@ Public Class Form1Tests
         f.rdRock.Checked = True
         Enter(f.txAdr, "01")
         Assert.Equal(Nes(0), Dot(f, 0, 0))
+        ' Issue: a number whose table entry is past the file's end was kept, and a resize crashed.
+        Enter(f.txRAdrup, "3FFF0")
+        Enter(f.txAdr, "FF")
+        f.Width += 40
+        Assert.Equal(f.pic.Width, f.pic.Image.Width)
         f.Close()
     End Sub
 
@@ -144,6 +149,10 @@ Public Class Form1Tests
         f.txSAdrup.Text = "28520"
         Enter(f.txSAdrdw, "28420")
         Assert.Equal(Nes(0), Dot(f, 0, 0))
+        Assert.Equal(Nes(&H2C), Dot(f, -8, 0))
+        ' Issue: a table outside the file was kept, and a resize crashed.
+        Enter(f.txSAdrup, "FFFFF")
+        f.Width += 40
         Assert.Equal(Nes(&H2C), Dot(f, -8, 0))
         f.Close()
     End Sub
