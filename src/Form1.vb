@@ -39,25 +39,25 @@ Public Class Form1
             fs.Close()
 
             'コントロールの設定
-            Dim cnt As Control, cnt2 As Control, cnt3 As Control, cnt4 As Control, cnt5 As Control, cnt6 As Control
+            Dim cnt As Control
             ' Designer controls start disabled, so nothing can call Draw before buf is filled.
             For Each cnt In Me.Controls
                 cnt.Enabled = True
             Next
-            For Each cnt2 In grPt.Controls
-                cnt2.Enabled = True
+            For Each cnt In grPt.Controls
+                cnt.Enabled = True
             Next
-            For Each cnt3 In grRAdr.Controls
-                cnt3.Enabled = True
+            For Each cnt In grRAdr.Controls
+                cnt.Enabled = True
             Next
-            For Each cnt4 In grEAdr.Controls
-                cnt4.Enabled = True
+            For Each cnt In grEAdr.Controls
+                cnt.Enabled = True
             Next
-            For Each cnt5 In grSAdr.Controls
-                cnt5.Enabled = True
+            For Each cnt In grSAdr.Controls
+                cnt.Enabled = True
             Next
-            For Each cnt6 In pnPal.Controls
-                cnt6.Enabled = True
+            For Each cnt In pnPal.Controls
+                cnt.Enabled = True
             Next
             ' Selecting the last entry raises SelectedIndexChanged, which loads pattern lines and
             ' draws. When it is already selected nothing is raised, so the handler is called.
@@ -72,12 +72,12 @@ Public Class Form1
 
     Private Sub ShowAddresses()
         txRAdrup.Text = Hex(RAdrup)
-        txRAdrdw.Text = Hex(RAdrdw.ToString)
-        txEAdrup.Text = Hex(EAdrup.ToString)
-        txEAdrdw.Text = Hex(EAdrdw.ToString)
-        txSAdrup.Text = Hex(SAdrup.ToString)
-        txSAdrdw.Text = Hex(SAdrdw.ToString)
-        txRPalAdr.Text = Hex(RPalAdr.ToString)
+        txRAdrdw.Text = Hex(RAdrdw)
+        txEAdrup.Text = Hex(EAdrup)
+        txEAdrdw.Text = Hex(EAdrdw)
+        txSAdrup.Text = Hex(SAdrup)
+        txSAdrdw.Text = Hex(SAdrdw)
+        txRPalAdr.Text = Hex(RPalAdr)
     End Sub
     'アドレス入力
     Private Sub txAdr_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txAdr.KeyPress
@@ -98,8 +98,7 @@ Public Class Form1
         ' The nes resource holds 64 colours of three bytes (R, G, B) each. Index &H2C reads bytes
         ' 132-134.
         Dim ii As Integer = i Mod 64
-        Dim brush As New SolidBrush(Color.FromArgb(My.Resources.nes(ii * 3), My.Resources.nes(ii * 3 + 1), My.Resources.nes(ii * 3 + 2)))
-        Return brush
+        Return New SolidBrush(Color.FromArgb(My.Resources.nes(ii * 3), My.Resources.nes(ii * 3 + 1), My.Resources.nes(ii * 3 + 2)))
     End Function
 
     Private Sub Draw()
@@ -236,7 +235,7 @@ Public Class Form1
             Case Else
                 Enemies.Index = cmSpr.SelectedIndex
                 Dim enaddr(5) As Integer
-                Dim enemyGraph() As UInt16 = Enemies.Graph.Clone
+                Dim enemyGraph() As UInt16 = Enemies.Graph
                 For i As Integer = 0 To 5
                     If Not enemyGraph(i) = 0 Then
                         ' High byte minus &H8000, plus low byte times &H4000. For example, &H9003
