@@ -220,7 +220,7 @@ Public Class Form1
             ' For indexes 48-55 the palette block is (index - 47) * 4 bytes past RPalAdr, so index
             ' 48 reads RPalAdr + 5 to + 7.
             Case &H30, &H31, &H32, &H33, &H34, &H35, &H36, &H37
-                SetPTable(9, buf(218689 + 51 + cmSpr.SelectedIndex - 47) * &H100 + &HC000 + 16)
+                SetPTable(9, buf(&H35674 + (cmSpr.SelectedIndex - 47)) * &H100 + &HC000 + 16)
                 For i As Integer = 1 To 3
                     Palette(0, i) = buf(RPalAdr + i + ((cmSpr.SelectedIndex - 47) * 4))
                     pnPal.Controls(i).Text = Hex(buf(RPalAdr + i + ((cmSpr.SelectedIndex - 47) * 4)))
