@@ -96,7 +96,7 @@ Public Class Form1Tests
         f.rdRock.Checked = True
         Enter(f.txAdr, "01")
         Assert.Equal(Nes(0), Dot(f, 0, 0))
-        ' Issue: a number whose table entry is past the file's end was kept, and a resize crashed.
+        ' A number whose table entry is past the file's end is not kept, so a resize still draws.
         Enter(f.txRAdrup, "3FFF0")
         Enter(f.txAdr, "FF")
         f.Width += 40
@@ -150,7 +150,7 @@ Public Class Form1Tests
         Enter(f.txSAdrdw, "28420")
         Assert.Equal(Nes(0), Dot(f, 0, 0))
         Assert.Equal(Nes(&H2C), Dot(f, -8, 0))
-        ' Issue: a table outside the file was kept, and a resize crashed.
+        ' A table outside the file is not kept, so a resize still draws.
         Enter(f.txSAdrup, "FFFFF")
         f.Width += 40
         Assert.Equal(Nes(&H2C), Dot(f, -8, 0))
@@ -221,7 +221,7 @@ Public Class Form1Tests
         g.Close()
     End Sub
 
-    ' Issue: the default button changed only My.Settings, so closing saved the old fields.
+    ' The default button sets the fields too, so closing does not save the old ones.
     <Fact>
     Sub DefaultButtonResetsFieldsAndBoxesBeforeAnyFile()
         DefaultSettings()
@@ -237,7 +237,7 @@ Public Class Form1Tests
         Assert.Equal(&H3D30F, My.Settings.RPalAdr)
     End Sub
 
-    ' Issue: the second file's picture was not shown, as the last entry was already selected.
+    ' The second file's picture is shown, though the last entry is already selected.
     <Fact>
     Sub SecondOpenShowsTheSecondFile()
         Dim f As Form1 = NewForm()
@@ -252,7 +252,7 @@ Public Class Form1Tests
         f.Close()
     End Sub
 
-    ' Issue: a wheel turn before a file was open called Draw on no data.
+    ' A wheel turn before a file is open does not call Draw on no data.
     <Fact>
     Sub WheelBeforeOpenDoesNotDraw()
         Dim f As Form1 = NewForm()

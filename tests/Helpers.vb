@@ -12,7 +12,7 @@ Module Helpers
         Dim b(262159) As Byte
         b(&H1010) = &H80 : b(&H101F) = &H1      ' tile 0: colour 1 top left, colour 2 bottom right
         b(&H9718) = &H80                         ' enemy 1's pattern line 12, colour 2
-        b(&HD010) = &H80 : b(218741) = &H10      ' entry 48's line 9 at &HD010
+        b(&HD010) = &H80 : b(&H35675) = &H10     ' entry 48's line 9 at &HD010
         b(&H2018) = &H80 : b(&H3567D) = &HA0     ' entry 56's line 9 at &H2010, colour 2
         Put(b, &H3D310, &H2C, &H11, &H30)        ' palettes at RPalAdr + 1, + 5, + 37
         Put(b, &H3D314, &H16, &H17, &H18)
